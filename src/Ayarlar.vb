@@ -60,7 +60,7 @@ Public Class Ayarlar
         Try
             Dim info As New System.IO.DirectoryInfo(Form1.SECILENDIZIN)
             If info.Exists Then
-                System.Diagnostics.Process.Start(Form1.SECILENDIZIN)
+                System.Diagnostics.Process.Start("explorer.exe", Form1.SECILENDIZIN)
             Else
                 If Not Giris.SifreliInfo.Exists Then GoTo Kaldir
                 If System.IO.Directory.Exists(Form1.SECILENDIZIN & " [Güvenli]") Then
@@ -78,7 +78,7 @@ Public Class Ayarlar
             End If
             Dim d As New Process
             d.StartInfo.WindowStyle = ProcessWindowStyle.Minimized
-            System.Diagnostics.Process.Start(Form1.SECILENDIZIN)
+            System.Diagnostics.Process.Start("explorer.exe", Form1.SECILENDIZIN)
             Form1.KilitliMi = False
             Me.Focus()
             System.Threading.Thread.Sleep(10)

@@ -96,7 +96,7 @@ Public Class Giris
             If IO.File.Exists(Form1.SECILENDIZIN & "\" & "desktop.ini") = True Then IO.File.Delete(Form1.SECILENDIZIN & "\" & "desktop.ini")
         End If
 
-        Diagnostics.Process.Start(Form1.SECILENDIZIN)
+        Diagnostics.Process.Start("explorer.exe", Form1.SECILENDIZIN)
 
         ' The state flips only after the move succeeds. The access time is then read from the
         ' reopened folder.
