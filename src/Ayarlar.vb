@@ -41,8 +41,8 @@ Public Class Ayarlar
         Me.Location = Giris.GirisLokasyonu
         Dim RegDB As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\lanveNex\DB")
         DizinOtomatikAcilsinMi = RegDB.GetValue("DizinOtomatikAcilsin")
-        txt_Ad.Text = RegDB.GetValue("ad")
-        txt_SecilenDizin.Text = RegDB.GetValue("secilendizin")
+        txt_Ad.Text = RegDB.GetValue("Ad")
+        txt_SecilenDizin.Text = RegDB.GetValue("SecilenDizin")
         If DizinOtomatikAcilsinMi = "1" Then
             chk_SifreGirildiktenSonraPencereAcilsin.Checked = True
         Else : chk_SifreGirildiktenSonraPencereAcilsin.Checked = False
