@@ -55,12 +55,12 @@ Public Class Giris
             x.ShowDialog()
 
         End If
-        Application.Exit()
+        End
 
     End Function
 
-    Private Sub Giris_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        SifrelemPenceresi()
+    Private Sub Giris_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        If e.CloseReason = CloseReason.UserClosing Then SifrelemPenceresi()
 
     End Sub
 
@@ -402,7 +402,7 @@ son:
 
         End If
         NI.Visible = False
-        Application.Exit()
+        End
 
 
     End Sub

@@ -103,7 +103,7 @@ Public Class Sifreleme
         Me.Location = New Point(Giris.GirisLokasyonu.X + 12, Giris.GirisLokasyonu.Y + 22)
     End Sub
 
-    Private Sub Sifreleme_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        MessageBox.Show("Herhangi bir seçim yapmadan çıkış yaptınız!", "Uyarı", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+    Private Sub Sifreleme_Closing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        If e.CloseReason = CloseReason.UserClosing Then MessageBox.Show("Herhangi bir seçim yapmadan çıkış yaptınız!", "Uyarı", MessageBoxButtons.OK, MessageBoxIcon.Warning)
     End Sub
 End Class
