@@ -85,6 +85,7 @@ Public Class Ayarlar
             MessageBox.Show("Seçmiş olduğunuz klasör açıldı. Program kaldırılırken klasörünüz yerinde bırakılacak.", "Dosya Bekçisi", MessageBoxButtons.OK, MessageBoxIcon.Information)
 Kaldir:
             System.Diagnostics.Process.Start("MsiExec.exe", "/x{E19CA2E9-3202-404E-9D5B-9C82EDC0070D} /qb+")
+            Application.Exit()
             End
         Catch ex As Exception
             MsgBox(ex.Message)

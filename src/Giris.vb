@@ -55,6 +55,7 @@ Public Class Giris
             x.ShowDialog()
 
         End If
+        Application.Exit()
         End
 
     End Function
@@ -402,6 +403,7 @@ son:
 
         End If
         NI.Visible = False
+        Application.Exit()
         End
 
 
