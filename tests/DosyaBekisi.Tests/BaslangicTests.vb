@@ -1,5 +1,6 @@
 ''' <summary>J1 Start, J2 First-run setup, J3 First-run exit, J4 Log in.</summary>
 Public Class BaslangicTests
+    Inherits Testler
 
     <Fact>
     Sub J1_Form1_ayarlari_okur_kilidi_klasorden_anlar()

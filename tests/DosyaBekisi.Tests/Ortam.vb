@@ -60,15 +60,6 @@ Friend Module Ortam
         Form1.SECILENDIZIN = Klasor
         Form1.KilitliMi = False
         IlkAcilis.TamamBasildiMi = False
-        GirisiSifirla(kilitli)
-        k.Flush()
-    End Sub
-
-    ''' <summary>
-    ''' Apart, so that Mono, which may set up Giris's shared fields as soon as it compiles a method
-    ''' that names them, does so after SECILENDIZIN is set.
-    ''' </summary>
-    Private Sub GirisiSifirla(kilitli As Boolean)
         Giris.AyarlarAcildiMi = False
         Giris.SifreliInfo = New DirectoryInfo(Giris.YeniDizin)
         If kilitli Then
@@ -76,6 +67,7 @@ Friend Module Ortam
                 Giris.KlasoruKilitle()
             End Using
         End If
+        k.Flush()
     End Sub
 
     Function Deger(degerAdi As String) As String
@@ -108,6 +100,16 @@ Friend Module Ortam
         GetType(Control).GetMethod(olay, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
     End Sub
 End Module
+
+''' <summary>
+''' Every test class starts here. Giris sets up its shared fields from SECILENDIZIN once, and Mono
+''' may do that as soon as it compiles a test that names them, before the test has run.
+''' </summary>
+Public MustInherit Class Testler
+    Protected Sub New()
+        Form1.SECILENDIZIN = Klasor
+    End Sub
+End Class
 
 ''' <summary>
 ''' Answers the modal windows the program opens, from a Windows Forms timer, which ticks inside
@@ -159,6 +161,7 @@ Friend Class Calisan
     Private ReadOnly P As Process
 
     Sub New()
+        Application.DoEvents()
         P = Process.Start(New ProcessStartInfo("mono", "DosyaBekisi.exe") With {.UseShellExecute = False, .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory})
     End Sub
 
