@@ -114,14 +114,15 @@ End Class
 ''' <summary>
 ''' Answers the modal windows the program opens, from a Windows Forms timer, which ticks inside
 ''' their modal loops. Each message box is written down as "caption|text"; every window takes the
-''' next answer: a DialogResult, or an action on the window. OK when none is left.
+''' next answer: a DialogResult, or an action on the window. OK when none is left. A window still
+''' open ten seconds after its answer is closed and noted, so that the test fails instead of hanging.
 ''' </summary>
 Friend Class Cevaplar
     Implements IDisposable
     Public ReadOnly Mesajlar As New List(Of String)
     Public ReadOnly Pencereler As New List(Of String)
     Private ReadOnly Yanitlar As Queue(Of Object)
-    Private ReadOnly Gorulen As New HashSet(Of Form)
+    Private ReadOnly Gorulen As New Dictionary(Of Form, Date)
     Private WithEvents Saat As New Timer With {.Interval = 50}
 
     Sub New(ParamArray yanitlar() As Object)
@@ -131,7 +132,12 @@ Friend Class Cevaplar
 
     Private Sub Saat_Tick(sender As Object, e As EventArgs) Handles Saat.Tick
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-            If f.Modal AndAlso f.Visible AndAlso Gorulen.Add(f) Then
+            If Gorulen.ContainsKey(f) AndAlso f.Visible AndAlso Date.Now > Gorulen(f).AddSeconds(10) Then
+                Mesajlar.Add("still open: " & f.Text)
+                f.Close()
+            End If
+            If f.Modal AndAlso f.Visible AndAlso Not Gorulen.ContainsKey(f) Then
+                Gorulen(f) = Date.Now
                 Dim yanit = If(Yanitlar.Count > 0, Yanitlar.Dequeue(), DialogResult.OK)
                 Pencereler.Add(f.GetType().Name)
                 If f.GetType().Name = "MessageBoxForm" Then
