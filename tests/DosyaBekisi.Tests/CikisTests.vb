@@ -69,10 +69,6 @@ Public Class CikisTests
         End Using
         Assert.True(Acik())
         Dim beklenen = "explorer.exe " & Klasor & vbLf & "MsiExec.exe /x{E19CA2E9-3202-404E-9D5B-9C82EDC0070D} /qb+" & vbLf
-        For i = 1 To 50
-            If Cagri() = beklenen Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.Equal(beklenen, Cagri())
+        Assert.Equal(beklenen, Bekle(beklenen))
     End Sub
 End Class

@@ -2,14 +2,6 @@
 Public Class KlasorTests
     Inherits Testler
 
-    Private Shared Function Bekle(beklenen As String) As String
-        For i = 1 To 50
-            If Cagri() = beklenen Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Return Cagri()
-    End Function
-
     <Fact>
     Sub J5_AC_kilitli_klasoru_yerine_getirir_ve_gosterir()
         Hazirla(kilitli:=True)

@@ -95,6 +95,15 @@ Friend Module Ortam
         Return If(File.Exists(Cagrilar), File.ReadAllText(Cagrilar), "")
     End Function
 
+    ''' <summary>The recorders run beside the program: their calls, once they are the expected ones or after five seconds.</summary>
+    Function Bekle(beklenen As String) As String
+        For i = 1 To 50
+            If Cagri() = beklenen Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Return Cagri()
+    End Function
+
     ''' <summary>A press and release of the left button, as the mouse gives them.</summary>
     Sub Bas(c As Control, Optional olay As String = "OnMouseDown", Optional x As Integer = 10, Optional y As Integer = 5)
         GetType(Control).GetMethod(olay, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
