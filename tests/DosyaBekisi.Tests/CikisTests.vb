@@ -45,6 +45,18 @@ Public Class CikisTests
     End Sub
 
     <Fact>
+    Sub J10_Sifreleme_secim_yapilmadan_kapatilirsa_uyarir()
+        Hazirla()
+        Dim s As New Sifreleme
+        s.Show()
+        Using c As New Cevaplar()
+            s.Close()
+            Assert.Equal({"Uyarı|Herhangi bir seçim yapmadan çıkış yaptınız!"}, c.Mesajlar)
+        End Using
+        Assert.True(Acik())
+    End Sub
+
+    <Fact>
     Sub J6_KilitledenSonraKapansin_1_ise_kilitleyince_cikar()
         Hazirla(kapansin:="1")
         Using p As New Calisan()
