@@ -53,6 +53,7 @@ Public Class Giris
         If Info2.Exists Then
             Dim x As New Sifreleme
             x.ShowDialog()
+            x.Dispose()
 
         End If
         Application.Exit()
@@ -186,6 +187,7 @@ son:
         GirisLokasyonu = Me.Location
         Dim Ayar As New Ayarlar
         Ayar.ShowDialog()
+        Ayar.Dispose()
         lbl_Baslik.Text = "      Hoşgeldiniz " & Form1.AD
         Me.Show()
 
@@ -400,6 +402,7 @@ son:
         If Info2.Exists Then
             Dim x As New Sifreleme
             x.ShowDialog()
+            x.Dispose()
 
         End If
         NI.Visible = False

@@ -32,6 +32,21 @@ Public Class CikisTests
     End Sub
 
     <Fact>
+    Sub J10_Ayarlar_Kaydet_sonrasi_CIKIS_Klasor_Acik_Kalsin_0_ile_biter()
+        Hazirla()
+        Using p As New Calisan()
+            p.GirisYap()
+            p.Tikla(Calisan.GIRIS, 82, 110)
+            p.Tikla("^Ayarlar$", 240, 260)
+            p.Onayla(Calisan.FORM1)
+            p.Tikla(Calisan.GIRIS, 248, 110)
+            p.Tikla(SECIM, 84, 32)
+            Assert.Equal(0, p.Bitis())
+        End Using
+        Assert.True(Acik())
+    End Sub
+
+    <Fact>
     Sub J10_acikken_CIKIS_Klasoru_Kilitle_Cik_kilitleyip_cikar()
         Hazirla()
         Using p As New Calisan()
