@@ -64,12 +64,15 @@ Public Class ORTAKSINIF
         Dim ANAK As RegistryKey
         ANAK = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\lanveNex\DB", True)
         ANAK.SetValue(Anahtar, Deger)
+        ANAK.Close()
     End Function
 
     Shared Function RegistryOku(ByVal anahtar As String) As String
         Dim ANAK As RegistryKey
-        ANAK = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\lanveNex\DB", True)
-        Return ANAK.GetValue(anahtar)
+        ANAK = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\lanveNex\DB")
+        If ANAK Is Nothing Then Return Nothing
+        RegistryOku = ANAK.GetValue(anahtar)
+        ANAK.Close()
     End Function
 
 

@@ -92,6 +92,9 @@ Public Class KlasorTests
             g.btn_Bilgi.PerformClick()
             Assert.Equal("Bilgi|SEÇİLEN DİZİN : " & Klasor & vbNewLine & "EN SON ERİŞME TARİHİ : " & erisim.ToShortDateString() & vbNewLine & "EN SON ERİŞME SAATİ : " & erisim.ToShortTimeString(), c.Mesajlar(0))
             Assert.Equal("Bilgi|SEÇİLEN DİZİN : " & Klasor & vbNewLine & "EN SON ERİŞME TARİHİ : 01.02.2003" & vbNewLine & "EN SON ERİŞME SAATİ : 04:05", c.Mesajlar(2))
+            Registry.LocalMachine.DeleteSubKeyTree(ANAHTAR)
+            g.btn_Bilgi.PerformClick()
+            Assert.Equal("Bilgi|SEÇİLEN DİZİN : " & Klasor & vbNewLine & "EN SON ERİŞME TARİHİ : " & vbNewLine & "EN SON ERİŞME SAATİ : ", c.Mesajlar(3))
         End Using
     End Sub
 
