@@ -371,7 +371,8 @@ son:
 
     ''' <summary>
     ''' WM_QUERYENDSESSION is handled here and not passed to the base class, so the offer to lock
-    ''' comes first. Every other message goes to the base class as usual.
+    ''' comes first. It then answers TRUE, so the session may still end. Every other message goes to
+    ''' the base class as usual.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         If m.Msg = WM_QUERYENDSESSION Then
@@ -380,6 +381,7 @@ son:
                     KlasoruKilitle()
                 End If
             End If
+            m.Result = New IntPtr(1)
         Else
             MyBase.WndProc(m)
         End If

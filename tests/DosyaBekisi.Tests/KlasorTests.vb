@@ -103,13 +103,14 @@ Public Class KlasorTests
         Hazirla()
         Dim g = GirisYap()
         Dim wndProc = GetType(Giris).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-        Dim ileti = Message.Create(g.Handle, &H11, IntPtr.Zero, IntPtr.Zero)
+        Dim ileti As Object() = {Message.Create(g.Handle, &H11, IntPtr.Zero, IntPtr.Zero)}
         Using c As New Cevaplar(DialogResult.Cancel, DialogResult.OK, DialogResult.OK)
-            wndProc.Invoke(g, {ileti})
+            wndProc.Invoke(g, ileti)
             Assert.True(Acik())
-            wndProc.Invoke(g, {ileti})
+            Assert.Equal(New IntPtr(1), DirectCast(ileti(0), Message).Result)
+            wndProc.Invoke(g, ileti)
             Assert.True(Kilitli())
-            wndProc.Invoke(g, {ileti})
+            wndProc.Invoke(g, ileti)
             Assert.Equal(3, c.Mesajlar.Count)
             Assert.Equal("Dosya Bekçisi|Windows kapanıyor. Seçtiğiniz klasör açık kaldı. Şimdi kilitlemek istiyor musunuz ? ", c.Mesajlar(1))
         End Using
