@@ -128,6 +128,7 @@ Public Class Giris
                     Form1.SECILENDIZIN = ORTAKSINIF.RegistryOku("SecilenDizin")
                     Dim info2 As New IO.DirectoryInfo(Form1.SECILENDIZIN)
                     YeniDizin = Mid(Form1.SECILENDIZIN, 1, Form1.SECILENDIZIN.Length - info2.Name.Length) & "MsDriver32.syṣ"
+                    SifreliInfo = New IO.DirectoryInfo(YeniDizin)
                     ORTAKSINIF.DesktopINI_Yarat(Form1.SECILENDIZIN)
                     IO.Directory.Move(Form1.SECILENDIZIN, YeniDizin)
                     Dim Niteligi As New IO.FileAttributes

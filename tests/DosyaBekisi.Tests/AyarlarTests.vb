@@ -80,6 +80,15 @@ Public Class AyarlarTests
         Assert.True(Directory.Exists(GizliKlasor))
         Assert.True(File.Exists(Path.Combine(Klasor, "belge.txt")))
         Assert.False(Giris.AyarlarAcildiMi)
+        Using New Cevaplar(New Action(Of Form)(Sub(p)
+                                                   DirectCast(p, Ayarlar).txt_SecilenDizin.Text = Klasor
+                                                   DirectCast(p, Ayarlar).btn_Kaydet.PerformClick()
+                                               End Sub))
+            g.btn_AYARLAR.PerformClick()
+        End Using
+        Assert.True(Directory.Exists(yeni))
+        Assert.False(Directory.Exists(GizliKlasor))
+        Assert.True(File.Exists(Path.Combine(Klasor, "belge.txt")))
     End Sub
 
     <Fact>
