@@ -151,7 +151,7 @@ Public Class IlkAcilis
         ' Ends the whole process, not just this form.
         ExitProcess(GetExitCodeProcess(GetCurrentProcess, 0&))
     End Sub
-    Private Declare Sub ExitProcess Lib "kernel32" (ByVal uExitCode As Long)
-    Private Declare Function GetExitCodeProcess Lib "kernel32" (ByVal hProcess As Long, ByVal lpExitCode As Long) As Long
-    Private Declare Function GetCurrentProcess Lib "kernel32" () As Long
+    Private Declare Sub ExitProcess Lib "kernel32" (ByVal uExitCode As Integer)
+    Private Declare Function GetExitCodeProcess Lib "kernel32" (ByVal hProcess As IntPtr, ByRef lpExitCode As Integer) As Integer
+    Private Declare Function GetCurrentProcess Lib "kernel32" () As IntPtr
 End Class

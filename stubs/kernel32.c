@@ -4,13 +4,14 @@
 #include <stdlib.h>
 
 /* The pseudo-handle that stands for the calling process. */
-long GetCurrentProcess(void)
+void *GetCurrentProcess(void)
 {
-    return -1;
+    return (void *)-1;
 }
 
-/* With no place to put the code there is nothing to report: it fails and gives 0. */
-long GetExitCodeProcess(long hProcess, unsigned int *lpExitCode)
+/* Puts the exit code where lpExitCode points and gives TRUE (1); with no place for it, it fails
+   and gives 0. */
+int GetExitCodeProcess(void *hProcess, unsigned int *lpExitCode)
 {
     if (lpExitCode == NULL)
         return 0;

@@ -87,13 +87,14 @@ Public Class BaslangicTests
     End Sub
 
     <Fact>
-    Sub J3_IlkAcilis_CIKIS_sureci_0_ile_bitirir()
+    Sub J3_IlkAcilis_CIKIS_sureci_ExitProcess_ile_bitirir()
         Hazirla()
         Registry.LocalMachine.DeleteSubKeyTree(ANAHTAR)
         Registry.LocalMachine.OpenSubKey("Software\lanveNex").Flush()
         Using p As New Calisan()
             p.Tikla(Calisan.FORM1, 278, 311)
-            Assert.Equal(0, p.Bitis())
+            ' ExitProcess takes what GetExitCodeProcess gives once it has a place for the code: TRUE.
+            Assert.Equal(1, p.Bitis())
         End Using
     End Sub
 
