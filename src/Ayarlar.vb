@@ -43,6 +43,7 @@ Public Class Ayarlar
         DizinOtomatikAcilsinMi = RegDB.GetValue("DizinOtomatikAcilsin")
         txt_Ad.Text = RegDB.GetValue("Ad")
         txt_SecilenDizin.Text = RegDB.GetValue("SecilenDizin")
+        RegDB.Close()
         If DizinOtomatikAcilsinMi = "1" Then
             chk_SifreGirildiktenSonraPencereAcilsin.Checked = True
         Else : chk_SifreGirildiktenSonraPencereAcilsin.Checked = False
@@ -159,6 +160,11 @@ Kaldir:
                 Exit Sub
             End If
 
+            If txt_Sifre1.Text.IndexOfAny("çÇı".ToCharArray) <> -1 Then
+                MessageBox.Show("Problem çıkarmaması açısından türkçe karakter kullanmayınız !", "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+
             Form1.SIFRE = txt_Sifre1.Text
         End If
 
@@ -190,6 +196,8 @@ Kaldir:
         Yazici.SetValue("Ad", txt_Ad.Text)
         If chk_SifreGirildiktenSonraPencereAcilsin.Checked Then Yazici.SetValue("DizinOtomatikAcilsin", "1") Else Yazici.SetValue("DizinOtomatikAcilsin", "0")
         If chk_KilitledenSonraKapansin.Checked Then Yazici.SetValue("KilitledenSonraKapansin", "1") Else Yazici.SetValue("KilitledenSonraKapansin", "0")
+        RegDB.Close()
+        Yazici.Close()
 
         MessageBox.Show("Yeni ayarlarınız kaydedildi.", "Dosya Bekçisi", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Giris.AyarlarAcildiMi = True
@@ -229,11 +237,11 @@ Kaldir:
 
         e.Graphics.FillRectangle(brush, e.ClipRectangle)
 
-        Dim innerRect As Rectangle = New Rectangle(1, 1, e.ClipRectangle.Width - 4, e.ClipRectangle.Height - 4)
+        Dim innerRect As Rectangle = New Rectangle(1, 1, btn.Width - 4, btn.Height - 4)
 
         Dim TextRect As RectangleF = New RectangleF(innerRect.X, innerRect.Y, innerRect.Width, innerRect.Height)
-        Dim TopFillBrush As New LinearGradientBrush(New Rectangle(0, 0, 10, e.ClipRectangle.Height), BUTON_ARKAPLAN_RENGI_yukari, BUTON_ARKAPLAN_RENGI_asagi, LinearGradientMode.Vertical)
-        Dim PressedFillBrush As New LinearGradientBrush(New Rectangle(0, 0, 10, e.ClipRectangle.Height), BUTON_ARKAPLAN_RENGI_asagi, BUTON_ARKAPLAN_RENGI_yukari, LinearGradientMode.Vertical)
+        Dim TopFillBrush As New LinearGradientBrush(New Rectangle(0, 0, 10, btn.Height), BUTON_ARKAPLAN_RENGI_yukari, BUTON_ARKAPLAN_RENGI_asagi, LinearGradientMode.Vertical)
+        Dim PressedFillBrush As New LinearGradientBrush(New Rectangle(0, 0, 10, btn.Height), BUTON_ARKAPLAN_RENGI_asagi, BUTON_ARKAPLAN_RENGI_yukari, LinearGradientMode.Vertical)
 
         Dim sformat As New StringFormat()
         sformat.Alignment = StringAlignment.Center
@@ -243,17 +251,17 @@ Kaldir:
         If state <> BtnState.Disabled Then
             e.Graphics.DrawImage(btn.Image, BUTON_IMAGE_LOKASYON)
 
-            e.Graphics.DrawLine(SystemPens.ControlDarkDark, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Left, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Bottom - 4, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Left, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Top + 3)
-            e.Graphics.DrawArc(SystemPens.ControlDarkDark, New Rectangle(New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Left, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Top, 6, 6), 180, 90)
+            e.Graphics.DrawLine(SystemPens.ControlDarkDark, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Left, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Bottom - 4, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Left, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Top + 3)
+            e.Graphics.DrawArc(SystemPens.ControlDarkDark, New Rectangle(New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Left, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Top, 6, 6), 180, 90)
 
-            e.Graphics.DrawLine(SystemPens.ControlDarkDark, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Left + 3, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Top, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Right - 4, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Top)
-            e.Graphics.DrawArc(SystemPens.ControlDark, New Rectangle(New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Right - 7, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Top, 6, 6), 270, 90)
+            e.Graphics.DrawLine(SystemPens.ControlDarkDark, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Left + 3, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Top, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Right - 4, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Top)
+            e.Graphics.DrawArc(SystemPens.ControlDark, New Rectangle(New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Right - 7, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Top, 6, 6), 270, 90)
 
-            e.Graphics.DrawLine(SystemPens.GrayText, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Right - 1, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Top + 3, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Right - 1, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Bottom - 4)
-            e.Graphics.DrawArc(SystemPens.GrayText, New Rectangle(New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Right - 7, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Bottom - 7, 6, 6), 0, 90)
+            e.Graphics.DrawLine(SystemPens.GrayText, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Right - 1, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Top + 3, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Right - 1, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Bottom - 4)
+            e.Graphics.DrawArc(SystemPens.GrayText, New Rectangle(New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Right - 7, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Bottom - 7, 6, 6), 0, 90)
 
-            e.Graphics.DrawLine(SystemPens.GrayText, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Right - 4, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Bottom - 1, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Left + 3, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Bottom - 1)
-            e.Graphics.DrawArc(SystemPens.ControlLight, New Rectangle(New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Left, New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2).Bottom - 7, 6, 6), 90, 90)
+            e.Graphics.DrawLine(SystemPens.GrayText, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Right - 4, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Bottom - 1, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Left + 3, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Bottom - 1)
+            e.Graphics.DrawArc(SystemPens.ControlLight, New Rectangle(New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Left, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Bottom - 7, 6, 6), 90, 90)
         End If
         Select Case state
             Case BtnState.Disabled

@@ -286,10 +286,10 @@ son:
         End If
 
         e.Graphics.FillRectangle(bkBrush, e.ClipRectangle)
-        Dim theRec As New Rectangle(1, 1, e.ClipRectangle.Width - 4, e.ClipRectangle.Height - 4)
+        Dim theRec As New Rectangle(1, 1, theButton.Width - 4, theButton.Height - 4)
         Dim newF As New RectangleF(theRec.X, theRec.Y, theRec.Width, theRec.Height)
-        Dim B1 As New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, 10, e.ClipRectangle.Height), XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_yukari, XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_asagi, Drawing2D.LinearGradientMode.Vertical)
-        Dim B2 As New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, 10, e.ClipRectangle.Height), XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_asagi, XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_yukari, Drawing2D.LinearGradientMode.Vertical)
+        Dim B1 As New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, 10, theButton.Height), XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_yukari, XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_asagi, Drawing2D.LinearGradientMode.Vertical)
+        Dim B2 As New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, 10, theButton.Height), XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_asagi, XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_yukari, Drawing2D.LinearGradientMode.Vertical)
         Dim aFormat As New StringFormat
         aFormat.Alignment = StringAlignment.Center
         aFormat.LineAlignment = StringAlignment.Center
@@ -300,7 +300,7 @@ son:
         If theState <> XP_STIL_DEGISKENLER.BtnState.Disabled Then
             e.Graphics.DrawImage(theButton.Image, XP_STIL_DEGISKENLER.BUTON_IMAGE_LOKASYON)
 
-            Dim borderRec As New Rectangle(0, 0, e.ClipRectangle.Width - 2, e.ClipRectangle.Height - 2)
+            Dim borderRec As New Rectangle(0, 0, theButton.Width - 2, theButton.Height - 2)
             With borderRec
                 e.Graphics.DrawLine(SystemPens.ControlDarkDark, .Left, .Bottom - 4, .Left, .Top + 3)
                 e.Graphics.DrawArc(SystemPens.ControlDarkDark, New Rectangle(.Left, .Top, 6, 6), 180, 90)

@@ -103,11 +103,16 @@ Public Class IlkAcilis
                 Exit Sub
             End If
 
+            If txt_Sifre1.Text.IndexOfAny("çÇı".ToCharArray) <> -1 Then
+                MessageBox.Show("Problem çıkarmaması açısından türkçe karakter kullanmayınız !", "Dikkat", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+
             ' OpenSubKey without True opens read-only, so after CreateSubKey the key is opened
             ' again as writable. Writing under LocalMachine needs admin rights, and SetValue
             ' throws without them.
             Dim regKey1 As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\lanveNex\DB")
-            Registry.LocalMachine.CreateSubKey("Software\lanveNex\DB") 'Sistemde yoksa oluştur
+            Registry.LocalMachine.CreateSubKey("Software\lanveNex\DB").Close() 'Sistemde yoksa oluştur
             regKey1 = Registry.LocalMachine.OpenSubKey("Software\lanveNex\DB", True)
             regKey1.SetValue("SecilenDizin", FB.SelectedPath) 'Anahtarı doldur
             regKey1.SetValue("Ad", txt_Ad.Text) 'Anahtarı doldur
@@ -116,6 +121,7 @@ Public Class IlkAcilis
             ' The name is passed to SIFRELE along with the password, so Ad and Sifre are written
             ' together.
             regKey1.SetValue("Sifre", KRIPTOGRAFI.SIFRELE(txt_Sifre1.Text, txt_Ad.Text)) 'Anahtarı doldur
+            regKey1.Close()
 
             ilkacilis_AD = txt_Ad.Text
             ilkacilis_SIFRE = txt_Sifre1.Text

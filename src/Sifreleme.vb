@@ -14,7 +14,8 @@ Public Class Sifreleme
         Dim path As System.Drawing.Drawing2D.GraphicsPath
         Dim rec As New Rectangle(0, 0, ClientSize.Width, Me.Height)
         path = Sifreleme.RoundRectPath(rec, 40)
-        Me.Region = New Region(path)
+        If Me.Region Is Nothing Then Me.Region = New Region(path)
+        path.Dispose()
     End Sub
 
     Shared Function RoundRectPath(ByVal rect As Rectangle, ByVal cornerRadius As Integer) As GraphicsPath
