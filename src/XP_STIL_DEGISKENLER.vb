@@ -20,30 +20,30 @@ Module XP_STIL_DEGISKENLER
     Public Const KOSE_YARICAPI As Integer = 3
     Public Const KOSE_YARICAPI_D As Integer = 6
 
-    Function RoundRectPath(ByVal rect As Rectangle, ByVal KOSE_YARICAPIadius As Integer) As GraphicsPath
-        Dim diameter As Integer = KOSE_YARICAPIadius * 2
+    Function RoundRectPath(ByVal rect As Rectangle, ByVal cornerRadius As Integer) As GraphicsPath
+        Dim diameter As Integer = cornerRadius * 2
         Dim path As New GraphicsPath
         ' top
-        path.AddLine(rect.Left + KOSE_YARICAPIadius, rect.Top, _
-        rect.Right - KOSE_YARICAPIadius, rect.Top)
+        path.AddLine(rect.Left + cornerRadius, rect.Top, _
+        rect.Right - cornerRadius, rect.Top)
         ' top right
         path.AddArc(New Rectangle(rect.Right - diameter, rect.Top, _
         diameter, diameter), 270, 90)
         ' right
-        path.AddLine(rect.Right, rect.Top + KOSE_YARICAPIadius, _
-        rect.Right, rect.Bottom - KOSE_YARICAPIadius)
+        path.AddLine(rect.Right, rect.Top + cornerRadius, _
+        rect.Right, rect.Bottom - cornerRadius)
         ' bottom right
         path.AddArc(New Rectangle(rect.Right - diameter, _
         rect.Bottom - diameter, diameter, diameter), 0, 90)
         ' bottom
-        path.AddLine(rect.Right - KOSE_YARICAPIadius, rect.Bottom, _
-        rect.Left + KOSE_YARICAPIadius, rect.Bottom)
+        path.AddLine(rect.Right - cornerRadius, rect.Bottom, _
+        rect.Left + cornerRadius, rect.Bottom)
         ' bottom left
         path.AddArc(New Rectangle(rect.Left, rect.Bottom - diameter, _
         diameter, diameter), 90, 90)
         ' left
-        path.AddLine(rect.Left, rect.Bottom - KOSE_YARICAPIadius, _
-        rect.Left, rect.Top + KOSE_YARICAPIadius)
+        path.AddLine(rect.Left, rect.Bottom - cornerRadius, _
+        rect.Left, rect.Top + cornerRadius)
         ' top left
         path.AddArc(New Rectangle(rect.Left, rect.Top, _
         diameter, diameter), 180, 90)
