@@ -251,17 +251,18 @@ Kaldir:
         If state <> BtnState.Disabled Then
             e.Graphics.DrawImage(btn.Image, BUTON_IMAGE_LOKASYON)
 
-            e.Graphics.DrawLine(SystemPens.ControlDarkDark, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Left, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Bottom - 4, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Left, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Top + 3)
-            e.Graphics.DrawArc(SystemPens.ControlDarkDark, New Rectangle(New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Left, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Top, 6, 6), 180, 90)
+            Dim borderRect As New Rectangle(0, 0, btn.Width - 2, btn.Height - 2)
+            e.Graphics.DrawLine(SystemPens.ControlDarkDark, borderRect.Left, borderRect.Bottom - 4, borderRect.Left, borderRect.Top + 3)
+            e.Graphics.DrawArc(SystemPens.ControlDarkDark, New Rectangle(borderRect.Left, borderRect.Top, 6, 6), 180, 90)
 
-            e.Graphics.DrawLine(SystemPens.ControlDarkDark, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Left + 3, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Top, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Right - 4, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Top)
-            e.Graphics.DrawArc(SystemPens.ControlDark, New Rectangle(New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Right - 7, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Top, 6, 6), 270, 90)
+            e.Graphics.DrawLine(SystemPens.ControlDarkDark, borderRect.Left + 3, borderRect.Top, borderRect.Right - 4, borderRect.Top)
+            e.Graphics.DrawArc(SystemPens.ControlDark, New Rectangle(borderRect.Right - 7, borderRect.Top, 6, 6), 270, 90)
 
-            e.Graphics.DrawLine(SystemPens.GrayText, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Right - 1, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Top + 3, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Right - 1, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Bottom - 4)
-            e.Graphics.DrawArc(SystemPens.GrayText, New Rectangle(New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Right - 7, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Bottom - 7, 6, 6), 0, 90)
+            e.Graphics.DrawLine(SystemPens.GrayText, borderRect.Right - 1, borderRect.Top + 3, borderRect.Right - 1, borderRect.Bottom - 4)
+            e.Graphics.DrawArc(SystemPens.GrayText, New Rectangle(borderRect.Right - 7, borderRect.Bottom - 7, 6, 6), 0, 90)
 
-            e.Graphics.DrawLine(SystemPens.GrayText, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Right - 4, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Bottom - 1, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Left + 3, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Bottom - 1)
-            e.Graphics.DrawArc(SystemPens.ControlLight, New Rectangle(New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Left, New Rectangle(0, 0, btn.Width - 2, btn.Height - 2).Bottom - 7, 6, 6), 90, 90)
+            e.Graphics.DrawLine(SystemPens.GrayText, borderRect.Right - 4, borderRect.Bottom - 1, borderRect.Left + 3, borderRect.Bottom - 1)
+            e.Graphics.DrawArc(SystemPens.ControlLight, New Rectangle(borderRect.Left, borderRect.Bottom - 7, 6, 6), 90, 90)
         End If
         Select Case state
             Case BtnState.Disabled
