@@ -247,22 +247,22 @@ Kaldir:
         sformat.Alignment = StringAlignment.Center
         sformat.LineAlignment = StringAlignment.Center
 
-        Dim path As GraphicsPath = RoundRectPath(innerRect, 3)
+        Dim path As GraphicsPath = RoundRectPath(innerRect, KOSE_YARICAPI)
         If state <> BtnState.Disabled Then
             e.Graphics.DrawImage(btn.Image, BUTON_IMAGE_LOKASYON)
 
             Dim borderRect As New Rectangle(0, 0, btn.Width - 2, btn.Height - 2)
             e.Graphics.DrawLine(SystemPens.ControlDarkDark, borderRect.Left, borderRect.Bottom - 4, borderRect.Left, borderRect.Top + 3)
-            e.Graphics.DrawArc(SystemPens.ControlDarkDark, New Rectangle(borderRect.Left, borderRect.Top, 6, 6), 180, 90)
+            e.Graphics.DrawArc(SystemPens.ControlDarkDark, New Rectangle(borderRect.Left, borderRect.Top, KOSE_YARICAPI_D, KOSE_YARICAPI_D), 180, 90)
 
             e.Graphics.DrawLine(SystemPens.ControlDarkDark, borderRect.Left + 3, borderRect.Top, borderRect.Right - 4, borderRect.Top)
-            e.Graphics.DrawArc(SystemPens.ControlDark, New Rectangle(borderRect.Right - 7, borderRect.Top, 6, 6), 270, 90)
+            e.Graphics.DrawArc(SystemPens.ControlDark, New Rectangle(borderRect.Right - 7, borderRect.Top, KOSE_YARICAPI_D, KOSE_YARICAPI_D), 270, 90)
 
             e.Graphics.DrawLine(SystemPens.GrayText, borderRect.Right - 1, borderRect.Top + 3, borderRect.Right - 1, borderRect.Bottom - 4)
-            e.Graphics.DrawArc(SystemPens.GrayText, New Rectangle(borderRect.Right - 7, borderRect.Bottom - 7, 6, 6), 0, 90)
+            e.Graphics.DrawArc(SystemPens.GrayText, New Rectangle(borderRect.Right - 7, borderRect.Bottom - 7, KOSE_YARICAPI_D, KOSE_YARICAPI_D), 0, 90)
 
             e.Graphics.DrawLine(SystemPens.GrayText, borderRect.Right - 4, borderRect.Bottom - 1, borderRect.Left + 3, borderRect.Bottom - 1)
-            e.Graphics.DrawArc(SystemPens.ControlLight, New Rectangle(borderRect.Left, borderRect.Bottom - 7, 6, 6), 90, 90)
+            e.Graphics.DrawArc(SystemPens.ControlLight, New Rectangle(borderRect.Left, borderRect.Bottom - 7, KOSE_YARICAPI_D, KOSE_YARICAPI_D), 90, 90)
         End If
         Select Case state
             Case BtnState.Disabled

@@ -294,7 +294,7 @@ son:
         aFormat.Alignment = StringAlignment.Center
         aFormat.LineAlignment = StringAlignment.Center
 
-        Dim thePath As Drawing2D.GraphicsPath = XP_STIL_DEGISKENLER.RoundRectPath(theRec, 3)
+        Dim thePath As Drawing2D.GraphicsPath = XP_STIL_DEGISKENLER.RoundRectPath(theRec, XP_STIL_DEGISKENLER.KOSE_YARICAPI)
 
         ' The border is drawn in every state except Disabled.
         If theState <> XP_STIL_DEGISKENLER.BtnState.Disabled Then
@@ -303,13 +303,13 @@ son:
             Dim borderRec As New Rectangle(0, 0, theButton.Width - 2, theButton.Height - 2)
             With borderRec
                 e.Graphics.DrawLine(SystemPens.ControlDarkDark, .Left, .Bottom - 4, .Left, .Top + 3)
-                e.Graphics.DrawArc(SystemPens.ControlDarkDark, New Rectangle(.Left, .Top, 6, 6), 180, 90)
+                e.Graphics.DrawArc(SystemPens.ControlDarkDark, New Rectangle(.Left, .Top, XP_STIL_DEGISKENLER.KOSE_YARICAPI_D, XP_STIL_DEGISKENLER.KOSE_YARICAPI_D), 180, 90)
                 e.Graphics.DrawLine(SystemPens.ControlDarkDark, .Left + 3, .Top, .Right - 4, .Top)
-                e.Graphics.DrawArc(SystemPens.ControlDark, New Rectangle(.Right - 7, .Top, 6, 6), 270, 90)
+                e.Graphics.DrawArc(SystemPens.ControlDark, New Rectangle(.Right - 7, .Top, XP_STIL_DEGISKENLER.KOSE_YARICAPI_D, XP_STIL_DEGISKENLER.KOSE_YARICAPI_D), 270, 90)
                 e.Graphics.DrawLine(SystemPens.GrayText, .Right - 1, .Top + 3, .Right - 1, .Bottom - 4)
-                e.Graphics.DrawArc(SystemPens.GrayText, New Rectangle(.Right - 7, .Bottom - 7, 6, 6), 0, 90)
+                e.Graphics.DrawArc(SystemPens.GrayText, New Rectangle(.Right - 7, .Bottom - 7, XP_STIL_DEGISKENLER.KOSE_YARICAPI_D, XP_STIL_DEGISKENLER.KOSE_YARICAPI_D), 0, 90)
                 e.Graphics.DrawLine(SystemPens.GrayText, .Right - 4, .Bottom - 1, .Left + 3, .Bottom - 1)
-                e.Graphics.DrawArc(SystemPens.ControlLight, New Rectangle(.Left, .Bottom - 7, 6, 6), 90, 90)
+                e.Graphics.DrawArc(SystemPens.ControlLight, New Rectangle(.Left, .Bottom - 7, XP_STIL_DEGISKENLER.KOSE_YARICAPI_D, XP_STIL_DEGISKENLER.KOSE_YARICAPI_D), 90, 90)
             End With
 
         End If
