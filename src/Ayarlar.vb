@@ -77,8 +77,6 @@ Public Class Ayarlar
                 System.IO.File.SetAttributes(Form1.SECILENDIZIN, System.IO.FileAttributes.Normal)
                 If System.IO.File.Exists(Form1.SECILENDIZIN & "\desktop.ini") Then System.IO.File.Delete(Form1.SECILENDIZIN & "\desktop.ini")
             End If
-            Dim d As New Process
-            d.StartInfo.WindowStyle = ProcessWindowStyle.Minimized
             System.Diagnostics.Process.Start("explorer.exe", Form1.SECILENDIZIN)
             Form1.KilitliMi = False
             Me.Focus()
@@ -189,14 +187,12 @@ Kaldir:
             End If
         End If
 
-        Dim RegDB As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\lanveNex\DB")
         Dim Yazici As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\lanveNex\DB", True)
         Yazici.SetValue("SecilenDizin", txt_SecilenDizin.Text)
         Yazici.SetValue("Sifre", KRIPTOGRAFI.SIFRELE(Form1.SIFRE, Form1.AD))
         Yazici.SetValue("Ad", txt_Ad.Text)
         If chk_SifreGirildiktenSonraPencereAcilsin.Checked Then Yazici.SetValue("DizinOtomatikAcilsin", "1") Else Yazici.SetValue("DizinOtomatikAcilsin", "0")
         If chk_KilitledenSonraKapansin.Checked Then Yazici.SetValue("KilitledenSonraKapansin", "1") Else Yazici.SetValue("KilitledenSonraKapansin", "0")
-        RegDB.Close()
         Yazici.Close()
 
         MessageBox.Show("Yeni ayarlarınız kaydedildi.", "Dosya Bekçisi", MessageBoxButtons.OK, MessageBoxIcon.Information)

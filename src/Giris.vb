@@ -131,14 +131,12 @@ Public Class Giris
                     SifreliInfo = New IO.DirectoryInfo(YeniDizin)
                     ORTAKSINIF.DesktopINI_Yarat(Form1.SECILENDIZIN)
                     IO.Directory.Move(Form1.SECILENDIZIN, YeniDizin)
-                    Dim Niteligi As New IO.FileAttributes
                     IO.File.SetAttributes(YeniDizin, IO.FileAttributes.ReadOnly Or IO.FileAttributes.Hidden Or IO.FileAttributes.System Or IO.FileAttributes.Archive)
                     AyarlarAcildiMi = False
                 Else
                     EnSonErismeTarihi_RegistryIsle()
                     ORTAKSINIF.DesktopINI_Yarat(Form1.SECILENDIZIN)
                     IO.Directory.Move(Form1.SECILENDIZIN, YeniDizin)
-                    Dim Niteligi As New IO.FileAttributes
                     IO.File.SetAttributes(YeniDizin, IO.FileAttributes.ReadOnly Or IO.FileAttributes.Hidden Or IO.FileAttributes.System Or IO.FileAttributes.Archive)
                 End If
             End If

@@ -108,10 +108,9 @@ Public Class IlkAcilis
                 Exit Sub
             End If
 
-            ' OpenSubKey without True opens read-only, so after CreateSubKey the key is opened
-            ' again as writable. Writing under LocalMachine needs admin rights, and SetValue
-            ' throws without them.
-            Dim regKey1 As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\lanveNex\DB")
+            ' CreateSubKey makes the key when it is missing, and the key is then opened as writable.
+            ' Writing under LocalMachine needs admin rights, and SetValue throws without them.
+            Dim regKey1 As RegistryKey
             Registry.LocalMachine.CreateSubKey("Software\lanveNex\DB").Close() 'Sistemde yoksa oluştur
             regKey1 = Registry.LocalMachine.OpenSubKey("Software\lanveNex\DB", True)
             regKey1.SetValue("SecilenDizin", FB.SelectedPath) 'Anahtarı doldur
