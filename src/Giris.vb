@@ -51,9 +51,9 @@ Public Class Giris
         Dim Info2 As New IO.DirectoryInfo(Form1.SECILENDIZIN)
 
         If Info2.Exists Then
-            Dim x As New Sifreleme
-            x.ShowDialog()
-            x.Dispose()
+            Dim Secim As New Sifreleme
+            Secim.ShowDialog()
+            Secim.Dispose()
 
         End If
         Application.Exit()
@@ -401,9 +401,9 @@ son:
         Dim Info2 As New IO.DirectoryInfo(Form1.SECILENDIZIN)
 
         If Info2.Exists Then
-            Dim x As New Sifreleme
-            x.ShowDialog()
-            x.Dispose()
+            Dim Secim As New Sifreleme
+            Secim.ShowDialog()
+            Secim.Dispose()
 
         End If
         NI.Visible = False
