@@ -285,9 +285,9 @@ son:
 
         e.Graphics.FillRectangle(bkBrush, e.ClipRectangle)
         Dim theRec As New Rectangle(1, 1, theButton.Width - 4, theButton.Height - 4)
-        Dim newF As New RectangleF(theRec.X, theRec.Y, theRec.Width, theRec.Height)
-        Dim B1 As New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, 10, theButton.Height), XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_yukari, XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_asagi, Drawing2D.LinearGradientMode.Vertical)
-        Dim B2 As New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, 10, theButton.Height), XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_asagi, XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_yukari, Drawing2D.LinearGradientMode.Vertical)
+        Dim TextRect As New RectangleF(theRec.X, theRec.Y, theRec.Width, theRec.Height)
+        Dim TopFillBrush As New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, 10, theButton.Height), XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_yukari, XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_asagi, Drawing2D.LinearGradientMode.Vertical)
+        Dim PressedFillBrush As New Drawing2D.LinearGradientBrush(New Rectangle(0, 0, 10, theButton.Height), XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_asagi, XP_STIL_DEGISKENLER.BUTON_ARKAPLAN_RENGI_yukari, Drawing2D.LinearGradientMode.Vertical)
         Dim aFormat As New StringFormat
         aFormat.Alignment = StringAlignment.Center
         aFormat.LineAlignment = StringAlignment.Center
@@ -316,25 +316,25 @@ son:
             Case XP_STIL_DEGISKENLER.BtnState.Disabled
                 e.Graphics.FillPath(SystemBrushes.ControlLight, thePath)
                 e.Graphics.DrawPath(SystemPens.ControlDarkDark, thePath)
-                e.Graphics.DrawString(theButton.Text, theButton.Font, SystemBrushes.ControlDarkDark, newF, aFormat)
+                e.Graphics.DrawString(theButton.Text, theButton.Font, SystemBrushes.ControlDarkDark, TextRect, aFormat)
 
                 e.Graphics.DrawImage(theButton.Image, XP_STIL_DEGISKENLER.BUTON_IMAGE_LOKASYON)
 
             Case XP_STIL_DEGISKENLER.BtnState.Hot, XP_STIL_DEGISKENLER.BtnState.Normal
-                e.Graphics.FillPath(B1, thePath)
+                e.Graphics.FillPath(TopFillBrush, thePath)
                 e.Graphics.DrawPath(SystemPens.ControlDarkDark, thePath)
-                e.Graphics.DrawString(theButton.Text, theButton.Font, SystemBrushes.FromSystemColor(theButton.ForeColor), newF, aFormat)
+                e.Graphics.DrawString(theButton.Text, theButton.Font, SystemBrushes.FromSystemColor(theButton.ForeColor), TextRect, aFormat)
 
                 e.Graphics.DrawImage(theButton.Image, XP_STIL_DEGISKENLER.BUTON_IMAGE_LOKASYON)
 
             Case XP_STIL_DEGISKENLER.BtnState.Pushed
-                e.Graphics.FillPath(B2, thePath)
+                e.Graphics.FillPath(PressedFillBrush, thePath)
                 Dim theRec2 As Rectangle
                 theRec2 = theRec
                 theRec2.Inflate(-1, -1)
                 e.Graphics.DrawRectangle(SystemPens.GrayText, theRec2)
                 e.Graphics.DrawPath(SystemPens.ControlDarkDark, thePath)
-                e.Graphics.DrawString(theButton.Text, theButton.Font, SystemBrushes.FromSystemColor(theButton.ForeColor), newF, aFormat)
+                e.Graphics.DrawString(theButton.Text, theButton.Font, SystemBrushes.FromSystemColor(theButton.ForeColor), TextRect, aFormat)
                 e.Graphics.DrawImage(theButton.Image, XP_STIL_DEGISKENLER.BUTON_IMAGE_LOKASYON)
 
         End Select
@@ -342,8 +342,8 @@ son:
         thePath.Dispose()
         aFormat.Dispose()
         bkBrush.Dispose()
-        B1.Dispose()
-        B2.Dispose()
+        TopFillBrush.Dispose()
+        PressedFillBrush.Dispose()
 
     End Sub
 
