@@ -175,9 +175,9 @@ son:
     ''' while the folder is locked.
     ''' </summary>
     Shared Function EnSonErismeTarihi_RegistryIsle()
-        Dim IFO As New IO.DirectoryInfo(Form1.SECILENDIZIN)
-        ORTAKSINIF.RegistryYaz("EnSonErismeTarihi", IFO.LastAccessTime.ToShortDateString) ' Klasör en son erişme tarihi
-        ORTAKSINIF.RegistryYaz("EnSonErismeSaati", IFO.LastAccessTime.ToShortTimeString)
+        Dim Info As New IO.DirectoryInfo(Form1.SECILENDIZIN)
+        ORTAKSINIF.RegistryYaz("EnSonErismeTarihi", Info.LastAccessTime.ToShortDateString) ' Klasör en son erişme tarihi
+        ORTAKSINIF.RegistryYaz("EnSonErismeSaati", Info.LastAccessTime.ToShortTimeString)
 
     End Function
 
