@@ -142,8 +142,8 @@ Public Class IlkAcilis
         Dim DosyaBekcisiDizin As System.IO.DirectoryInfo
         ' Cuts the last folder name off the path and appends a fixed name. For example,
         ' "C:\Veri\Gizli" (13 characters, name 5) keeps "C:\Veri\".
-        Dim SeciliDizinYol As String = Mid(FB.SelectedPath, 1, (FB.SelectedPath.Length - SeciliDizin.Name.Length)) & "MsDriver32.syṣ"
-        DosyaBekcisiDizin = New System.IO.DirectoryInfo(SeciliDizinYol)
+        Dim GizliDizinYol As String = Mid(FB.SelectedPath, 1, (FB.SelectedPath.Length - SeciliDizin.Name.Length)) & "MsDriver32.syṣ"
+        DosyaBekcisiDizin = New System.IO.DirectoryInfo(GizliDizinYol)
         If DosyaBekcisiDizin.Exists = True Then
             ' Clears the folder's own flags so Delete is not refused. Files inside keep theirs.
             DosyaBekcisiDizin.Attributes = FileAttributes.Normal
