@@ -86,15 +86,15 @@ Public Class Giris
                     IO.File.Delete(Form1.SECILENDIZIN & " [Güvenli]" & "\desktop.ini")
                 End If
                 ' Clears the ReadOnly attribute that KlasoruKilitle put on the placeholder.
-                IO.File.SetAttributes((Form1.SECILENDIZIN & " [Güvenli]"), IO.FileAttributes.Normal)
-                IO.Directory.Delete((Form1.SECILENDIZIN & " [Güvenli]"))
+                IO.File.SetAttributes(Form1.SECILENDIZIN & " [Güvenli]", IO.FileAttributes.Normal)
+                IO.Directory.Delete(Form1.SECILENDIZIN & " [Güvenli]")
             End If
 
             Threading.Thread.Sleep(10)
 
             IO.Directory.Move(YeniDizin, Form1.SECILENDIZIN)
             ' Clears the ReadOnly, Hidden and System attributes that were set when locking.
-            IO.File.SetAttributes((Form1.SECILENDIZIN), IO.FileAttributes.Normal)
+            IO.File.SetAttributes(Form1.SECILENDIZIN, IO.FileAttributes.Normal)
             If IO.File.Exists(Form1.SECILENDIZIN & "\" & "desktop.ini") = True Then IO.File.Delete(Form1.SECILENDIZIN & "\" & "desktop.ini")
         End If
 
@@ -144,13 +144,13 @@ Public Class Giris
             ' This part also runs when the folder is already locked. A call while locked only
             ' recreates a missing placeholder and reports success again.
             Threading.Thread.Sleep(10)
-            Dim Dir2 As IO.DirectoryInfo = New IO.DirectoryInfo((Form1.SECILENDIZIN & " [Güvenli]"))
+            Dim Dir2 As IO.DirectoryInfo = New IO.DirectoryInfo(Form1.SECILENDIZIN & " [Güvenli]")
             If Dir2.Exists = False Then
                 Dir2.Create()
                 ' The placeholder takes the original name plus " [Güvenli]", so it sits beside the
                 ' hidden folder.
-                ORTAKSINIF.DesktopINI_Yarat_KILITKLASORLU((Form1.SECILENDIZIN & " [Güvenli]"))
-                IO.File.SetAttributes((Form1.SECILENDIZIN & " [Güvenli]"), IO.FileAttributes.ReadOnly) ' Shared oldukları için onlara referans gerekmiyor
+                ORTAKSINIF.DesktopINI_Yarat_KILITKLASORLU(Form1.SECILENDIZIN & " [Güvenli]")
+                IO.File.SetAttributes(Form1.SECILENDIZIN & " [Güvenli]", IO.FileAttributes.ReadOnly) ' Shared oldukları için onlara referans gerekmiyor
             End If
 
             Form1.KilitliMi = True
@@ -364,7 +364,7 @@ son:
             LastTime = ORTAKSINIF.RegistryOku("EnSonErismeSaati")
 
         End If
-        MessageBox.Show(("SEÇİLEN DİZİN : " + Form1.SECILENDIZIN + vbNewLine + "EN SON ERİŞME TARİHİ : " + LastAccess) & vbNewLine & "EN SON ERİŞME SAATİ : " & LastTime, "Bilgi", MessageBoxButtons.OK)
+        MessageBox.Show("SEÇİLEN DİZİN : " + Form1.SECILENDIZIN + vbNewLine + "EN SON ERİŞME TARİHİ : " + LastAccess & vbNewLine & "EN SON ERİŞME SAATİ : " & LastTime, "Bilgi", MessageBoxButtons.OK)
 
     End Sub
 
