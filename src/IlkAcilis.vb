@@ -110,9 +110,8 @@ Public Class IlkAcilis
 
             ' CreateSubKey makes the key when it is missing, and the key is then opened as writable.
             ' Writing under LocalMachine needs admin rights, and SetValue throws without them.
-            Dim regKey1 As RegistryKey
             Registry.LocalMachine.CreateSubKey("Software\lanveNex\DB").Close() 'Sistemde yoksa oluştur
-            regKey1 = Registry.LocalMachine.OpenSubKey("Software\lanveNex\DB", True)
+            Dim regKey1 As RegistryKey = Registry.LocalMachine.OpenSubKey("Software\lanveNex\DB", True)
             regKey1.SetValue("SecilenDizin", FB.SelectedPath) 'Anahtarı doldur
             regKey1.SetValue("Ad", txt_Ad.Text) 'Anahtarı doldur
             regKey1.SetValue("DizinOtomatikAcilsin", "0") 'Anahtarı doldur
