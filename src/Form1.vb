@@ -44,6 +44,7 @@ Public Class Form1
             SIFRE = KRIPTOGRAFI.DESIFRELE(RegDB.GetValue("Sifre"), AD)
             SECILENDIZIN = RegDB.GetValue("SecilenDizin")
             DIZIN_OTOMATIK_ACILSIN = RegDB.GetValue("DizinOtomatikAcilsin")
+            RegDB.Close()
         End If
         KilitliMi = Not IO.Directory.Exists(SECILENDIZIN)
 
